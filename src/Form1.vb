@@ -16,6 +16,8 @@ Public Class Form1
             ' A zero result means no device was found, so nothing is opened.
             If (FoundDevice <> 0) Then
                 Label2.Text = "Device Found: " + SerialNumber.ToString
+                '//** Close the device opened before, so its handle is not lost
+                If (DeviceHandle <> 0) Then Call DelcomCloseDevice(DeviceHandle)
                 DeviceHandle = DelcomOpenDevice(SerialNumber, 0)
             Else
                 Label2.Text = "Delcom USB Device Not Found!"
@@ -35,6 +37,8 @@ Public Class Form1
 
     Private Sub Button_Quit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Quit.Click
         Call DelcomCloseDevice(DeviceHandle)
+        '//** Clear this handle, so closing the form does not close it again
+        DeviceHandle = 0
         Me.Close()
     End Sub
 
