@@ -24,7 +24,7 @@ Public Class Form1
             End If
 
         Catch ex As Exception
-            Label2.Text = " Device Not Found. " + ex.Message.ToString
+            Label2.Text = " Device Not Found. " + ex.Message
         End Try
     End Sub
 
@@ -53,7 +53,7 @@ Public Class Form1
 
         Catch ex As Exception
             Label1.Text = "Delcom DLL NOT FOUND!"
-            Label2.Text = ex.Message.ToString
+            Label2.Text = ex.Message
         End Try
     End Sub
 
@@ -75,7 +75,7 @@ Public Class Form1
             TextBoxPort0.Text = Data0.ToString : TextBoxPort1.Text = Data1.ToString
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -93,7 +93,7 @@ Public Class Form1
             Call DelcomWritePorts(DeviceHandle, Port0, Port1)
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class
